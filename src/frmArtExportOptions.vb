@@ -31,6 +31,7 @@ Public Class frmArtExportOptions
     Protected Overrides Sub LoadDialogOptions()
         gDialogOptMgr.GetOption(Me, chkExportStock, False)
         gDialogOptMgr.GetOption(Me, chkExportStockMag, False)
+        chkExportStockMag.Enabled = chkExportStock.Checked
     End Sub
 
     Private Sub chkExportStock_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkExportStock.CheckedChanged
