@@ -2,11 +2,6 @@
 Public Class frmBaseDlg
     Inherits Form
 
-    Public Sub New()
-        ' Controls validate on OK only, not each time focus leaves a field.
-        AutoValidate = AutoValidate.Disable
-    End Sub
-
     Protected Overridable Sub LoadDialogOptions()
     End Sub
 
@@ -14,7 +9,7 @@ Public Class frmBaseDlg
     End Sub
 
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
-        ' Mono ignores AutoValidate: focus moving to a button or box other than OK leaves the field unchecked.
+        ' Fields are checked on OK only: Mono ignores AutoValidate, so buttons and boxes other than OK must not validate.
         For Each ctl As Control In Controls
             If TypeOf ctl Is ButtonBase AndAlso ctl IsNot AcceptButton Then ctl.CausesValidation = False
         Next
